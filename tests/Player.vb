@@ -36,6 +36,7 @@ Friend Class Player
         Dim ui As New Threading.Thread(
             Sub()
                 Try
+                    Application.DoEvents()   ' gives the thread its message queue, so the timer is attached to it
                     p.Clock = New Timer With {.Interval = 10}
                     p.Clock.Start()
                     body(p)
@@ -51,16 +52,27 @@ Friend Class Player
         ui.IsBackground = True
         ui.SetApartmentState(Threading.ApartmentState.STA)
         ui.Start()
-        If Not ui.Join(60000) Then Throw New TimeoutException("the game waits for a move the player doesn't make")
+        If Not ui.Join(60000) Then Throw New TimeoutException("the game waits for a move the player doesn't make: " & String.Join(", ", From f In Application.OpenForms.Cast(Of Form)() Where f.Visible Select f.Text))
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
         Return p
     End Function
 
-    ''' <summary>Init's new game with the main screen showing, as Sub Main leaves it.</summary>
+    ''' <summary>Init's new game after the names, with the main screen showing, as Sub Main leaves it.</summary>
     Public Shared Sub NewGame()
+        myMyouji = "山田" : myNamae = "太郎" : ProductionName = "山田プロ"
         Init()
         Forms.MainForm.Show()
     End Sub
+
+    ''' <summary>GameLoop from a new game, after setup has changed the state.</summary>
+    Public Shared Function Week(ByVal setup As Action(Of Player), ParamArray buttons() As Integer) As Player
+        Return Play(
+            Sub(player)
+                NewGame()
+                If setup IsNot Nothing Then setup(player)
+                GameLoop()
+            End Sub, buttons)
+    End Function
 
     ''' <summary>The program's default form instances, one set a thread.</summary>
     Public Shared ReadOnly Property Forms As Global.BigProducer.My.MyProject.MyForms

@@ -35,10 +35,11 @@ Public Class StartTests
                 Assert.Equal(0, ContinueMode)
 
                 Player.NewGame()
-                Emp = 1 : IdolName(1) = "新人" : Fun2(1) = 777 : Sisan = 4321000 : Syuu = 3 : myNamae = "太郎"
+                Emp = 1 : IdolName(1) = "新人" : Fun2(1) = 777 : Sisan = 4321000 : Syuu = 3
                 SaveGame()
                 Dim face = IdolFace(1)
                 Init()
+                myNamae = ""
                 ContinueMode = -1
                 Player.Forms.titleForm.ShowDialog()
                 Assert.Equal(1, ContinueMode)
@@ -56,7 +57,6 @@ Public Class StartTests
                 SaveSetting("ANSoft", "BigProducer", "HiFunKazu", 0)
                 SaveSetting("ANSoft", "BigProducer", "MaxEmp", 0)
                 Player.NewGame()
-                ProductionName = "山田プロ"
                 Emp = 2 : Fun2(0) = 90000 : IdolName(1) = "一号" : Fun2(1) = 3000 : IdolName(2) = "二号" : Fun2(2) = 2000
                 HighScores()
                 Fun2(1) = 100 : Emp = 1
