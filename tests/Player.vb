@@ -82,12 +82,19 @@ Friend Class Player
     End Property
 
     ' Clicks once this tick is over, as a click that opens a dialog would hold the tick, and the
-    ' timer with it, until the dialog closes.
-    Private Shared Sub Press(ByVal button As Button)
-        button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+    ' timer with it, until the dialog closes. Until the click is made, the player waits.
+    Private Pending As Boolean
+    Private Sub Press(ByVal button As Button)
+        Pending = True
+        button.BeginInvoke(New MethodInvoker(
+            Sub()
+                Pending = False
+                button.PerformClick()
+            End Sub))
     End Sub
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
+        If Pending Then Return
         Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible)
         If TypeOf f Is frmEmp Then
             Dim talent As frmEmp = f
@@ -109,13 +116,13 @@ Friend Class Player
             Dim title As titleForm = f
             Dim choices = {title.Button1, title.Button2, title.Button3}
             Press(choices(Buttons.Dequeue() - 1))
-        ElseIf TypeOf f Is demoForm Then
+        ElseIf TypeOf f Is demoForm And Not NextStep Then
             Seen.Add(DirectCast(f, demoForm).Label1.Text)
             Press(DirectCast(f, demoForm).Button1)
         ElseIf TypeOf f Is MainForm Then
             Dim main As MainForm = f
-            If main.btnNext.Visible Then
-                Seen.Add(main.Label7.Text)
+            If main.btnNext.Visible And Not NextStep Then
+                Seen.Add(main.GroupBox3.Text & ":" & main.Label7.Text)
                 Press(main.btnNext)
             ElseIf main.GroupBox2.Visible And NextAction = 0 And Buttons.Count > 0 Then
                 Dim command = Buttons.Dequeue()

@@ -21,7 +21,7 @@ Public Class StartTests
                 Assert.Equal("1,000,000円", Player.Forms.MainForm.Label6.Text)
                 Assert.Equal(Now.Year + 1 & "年1月(第1週)", Player.Forms.MainForm.lblMonth.Text)
             End Sub, 1)
-        Assert.Equal(16, p.Seen.Count)
+        Assert.Equal(15, p.Seen.Count)
         Assert.Equal({"山田", "太郎", "山田プロ"}, {myMyouji, myNamae, ProductionName})
     End Sub
 
