@@ -16,6 +16,7 @@ Friend Class Player
     Public ReadOnly Typed As New Queue(Of String)
     ' What was shown: story lines, report lines, and each message box as caption and text.
     Public ReadOnly Seen As New List(Of String)
+    ' How often frmEmp or frmConcertMake was answered.
     Public Dialogs As Integer
     Private WithEvents Clock As Timer
 
