@@ -9,7 +9,7 @@ Public Class frmConcertMake
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim Price As Integer
-        ' An empty, zero or unreadable price leaves ConPrice at 0, and GameLoop opens the dialog again.
+        ' An empty, zero, negative or unreadable price leaves ConPrice at 0, and GameLoop opens the dialog again.
         If Integer.TryParse(TextBox1.Text, Price) And Price > 0 Then BPcode.ConPrice = Price
         BPcode.ConScale = Seats(ComboBox1.SelectedIndex)
         Me.Close()
