@@ -40,7 +40,7 @@ Module BPcode
         Dim bFrm As New ANSoftDemoDotNet.ANSoftDemoForm()
         bFrm.SetYear(2009)
         bFrm.ShowInTaskbar = False
-        bFrm.Show()
+        bFrm.ShowDialog()
         bFrm.Dispose()
 
         Randomize()

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Stand-in for the splash form of the outside ANSoftDemoDotNet library, which can't be had here:
-''' a plain window that shows the year given to SetYear for a moment when it is shown.
+''' a plain window that shows the year given to SetYear for a moment when it is shown, then closes itself.
 ''' </summary>
 Public Class ANSoftDemoForm
     Inherits Form
@@ -21,13 +21,14 @@ Public Class ANSoftDemoForm
         lblYear.Text = "ANSoft" & vbCrLf & year
     End Sub
 
-    ' Sub Main disposes the form right after Show, so Show keeps it on screen for a moment.
-    Public Shadows Sub Show()
-        MyBase.Show()
-        Dim shownUntil As DateTime = DateTime.Now.AddSeconds(1.5)
-        While DateTime.Now < shownUntil
-            Application.DoEvents()
-            System.Threading.Thread.Sleep(20)
-        End While
+    Private WithEvents CloseTimer As New Timer With {.Interval = 1500}
+
+    Private Sub ANSoftDemoForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        CloseTimer.Start()
+    End Sub
+
+    Private Sub CloseTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseTimer.Tick
+        CloseTimer.Stop()
+        Close()
     End Sub
 End Class

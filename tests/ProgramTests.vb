@@ -43,6 +43,8 @@ Public Class ProgramTests
         Using game = Process.Start(start)
             Try
                 Dim splash = WaitForWindow(display, "ANSoft", IntPtr.Zero)
+                Threading.Thread.Sleep(500)   ' the splash stays up a moment, not shown and gone at once
+                Assert.Equal(splash, WaitForWindow(display, "ANSoft", splash))
                 Dim window = WaitForWindow(display, "Big Producer", splash)
                 If newGame Then
                     ' Return on the title's focused button, はじめから, then the story's window.
