@@ -196,17 +196,17 @@ Module BPcode
         For i As Integer = 1 To 9   '画像セット用配列設置
             IdolFaceNumber(i) = i   '美織が1番なのはもともと
         Next
-        Dim Yo As Integer
-        Dim Tmp As Integer
+        Dim SlotA As Integer
+        Dim SlotB As Integer
         ' Swaps two random slots among 1..9 fifty times, with slot 10 as scratch. Slots 1..9 stay
         ' a permutation of 1..9, so each face picture lands in exactly one IdolFace entry. Equal
         ' picks change nothing.
         For i As Integer = 1 To 50  '画像テーブルをシャッフル
-            Yo = Int(Rnd() * 9) + 1
-            Tmp = Int(Rnd() * 9) + 1
-            IdolFaceNumber(10) = IdolFaceNumber(Yo)
-            IdolFaceNumber(Yo) = IdolFaceNumber(Tmp)
-            IdolFaceNumber(Tmp) = IdolFaceNumber(10)
+            SlotA = Int(Rnd() * 9) + 1
+            SlotB = Int(Rnd() * 9) + 1
+            IdolFaceNumber(10) = IdolFaceNumber(SlotA)
+            IdolFaceNumber(SlotA) = IdolFaceNumber(SlotB)
+            IdolFaceNumber(SlotB) = IdolFaceNumber(10)
         Next
 
         IdolFace(0) = frmIdolBank.picMio
