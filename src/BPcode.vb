@@ -362,7 +362,7 @@ Module BPcode
                         Dim Gain As Integer = ((Daritsu(I) * 300000))
                         ' Log10 of Fun2 is cut to one decimal. Fun2 = 500 gives 2.6, so each step
                         ' adds 2^2.6 ≈ 6.06, stored as 6.
-                        Dim Rick As Double = Int(Math.Log10(Fun2(I)) * 10) / 10
+                        Dim Exponent As Double = Int(Math.Log10(Fun2(I)) * 10) / 10
                         Dim BeforeToukei As Integer
                         Dim AfterToukei As Integer
                         BeforeToukei = ToukeiFun(I)
@@ -371,9 +371,9 @@ Module BPcode
                         ' change.
                         For i2 As Integer = 1 To 20
                             If Daritsu(I) > Rnd() Then
-                                Fun2(I) = Fun2(I) + (2 ^ Rick)
+                                Fun2(I) = Fun2(I) + (2 ^ Exponent)
                             End If
-                            Fun1(I) = Fun1(I) + (2 ^ Rick)
+                            Fun1(I) = Fun1(I) + (2 ^ Exponent)
                         Next
                         AfterToukei = ToukeiFun(I)
                         If BeforeToukei < AfterToukei Then
@@ -390,14 +390,14 @@ Module BPcode
                         Dim BeforeToukei As Integer
                         Dim AfterToukei As Integer
                         BeforeToukei = ToukeiFun(I)
-                        Dim Rick As Double = Int(Math.Log10(Fun2(I)) * 10) / 10
+                        Dim Exponent As Double = Int(Math.Log10(Fun2(I)) * 10) / 10
                         ' 1 raised to any power is 1, so each of the 50 rounds adds exactly 1 to
                         ' Fun1. With chance Fun2/Fun1 it also adds 1 to Fun2.
                         For i2 As Integer = 1 To 50
                             If Daritsu(I) > Rnd() Then
-                                Fun2(I) = Fun2(I) + (1 ^ Rick)
+                                Fun2(I) = Fun2(I) + (1 ^ Exponent)
                             End If
-                            Fun1(I) = Fun1(I) + (1 ^ Rick)
+                            Fun1(I) = Fun1(I) + (1 ^ Exponent)
                         Next
                         AfterToukei = ToukeiFun(I)
                         If BeforeToukei < AfterToukei Then
