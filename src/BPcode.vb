@@ -455,8 +455,8 @@ Module BPcode
                         Sisan = Sisan + (Uriage - Sakye)
                         Gyara = Gyara + Int(Uriage * 0.05)  '売り上げの5%をギャラ計上
                     Case 5  'デート
-                        Dim OTig As Integer
-                        OTig = 100 - Motivation(I)
+                        Dim Shortfall As Integer
+                        Shortfall = 100 - Motivation(I)
                         ' Adds one to Fun1 per step of 2 from current motivation up to 100.
                         ' Motivation 60 gives 21.
                         For i2 As Integer = Motivation(I) To 100 Step 2
@@ -467,12 +467,12 @@ Module BPcode
                             Motivation(I) = Motivation(I) + 25
                             Gyara = Gyara + 50000
                         Else
-                            InfoPrint("【オフ】" & vbCrLf & "今週はオフです。" & vbCrLf & "モチベーションアップのために費用が" & Format(OTig * 10000, "#,###,###") & "円かかりました。")
+                            InfoPrint("【オフ】" & vbCrLf & "今週はオフです。" & vbCrLf & "モチベーションアップのために費用が" & Format(Shortfall * 10000, "#,###,###") & "円かかりました。")
                             Motivation(I) = 100
-                            ' The off cost shown, OTig * 10,000, is not taken from Sisan here. It
+                            ' The off cost shown, Shortfall * 10,000, is not taken from Sisan here. It
                             ' goes into Gyara and is paid at the next settlement. Motivation 70
                             ' gives 300,000.
-                            Gyara = Gyara + (ToukeiFun(I) * 2) + (OTig * 10000)
+                            Gyara = Gyara + (ToukeiFun(I) * 2) + (Shortfall * 10000)
                         End If
                 End Select
                 '----毎月月イチ(10月1週目初め)
