@@ -444,15 +444,15 @@ Module BPcode
                                 Motivation(I) = Motivation(I) - 25
                         End Select
 
-                        Dim Sakye As Integer
+                        Dim VenueCost As Integer
                         ' Venue cost is 2,000 yen per seat whether filled or not, so 1,000 seats
                         ' cost 2,000,000.
-                        Sakye = ConScale * 2000
+                        VenueCost = ConScale * 2000
                         Dim Uriage As Integer
                         Uriage = ConArari * ConPrice
 
-                        InfoPrint("【コンサート】" & vbCrLf & "売り上げは" & Format(Uriage, "##,###,###") & "円、損益は" & Format(Uriage - Sakye, "##,###,###") & "円でした。")
-                        Sisan = Sisan + (Uriage - Sakye)
+                        InfoPrint("【コンサート】" & vbCrLf & "売り上げは" & Format(Uriage, "##,###,###") & "円、損益は" & Format(Uriage - VenueCost, "##,###,###") & "円でした。")
+                        Sisan = Sisan + (Uriage - VenueCost)
                         Gyara = Gyara + Int(Uriage * 0.05)  '売り上げの5%をギャラ計上
                     Case 5  'デート
                         Dim Shortfall As Integer
