@@ -419,28 +419,28 @@ Module BPcode
                             frmConcertMake.ShowDialog()
                         End While
 
-                        Dim ConArari As Integer
-                        ConArari = 0
+                        Dim TicketsSold As Integer
+                        TicketsSold = 0
                         For i2 As Integer = 1 To Fun2(I) * Motivation(I) / 50
                             ' A ticket sells when Rnd * price < 5000 * ratio. At price 5,000 and
                             ' ratio 0.5 that is a 50% chance. Any price at or below 5000 * ratio
                             ' sells on every draw.
                             If Rnd() * ConPrice < 5000 * Daritsu(I) Then
-                                ConArari = ConArari + 1
+                                TicketsSold = TicketsSold + 1
                             End If
                         Next
                         ' The sold-out case is tested first. Sales exactly equal to ConScale fall
                         ' to Case Else.
-                        Select Case ConArari
+                        Select Case TicketsSold
                             Case Is > ConScale  '満員
-                                ConArari = ConScale
+                                TicketsSold = ConScale
                                 InfoPrint("【コンサート】" & vbCrLf & "コンサートには" & ConScale & "人以上のファンが殺到しました!大人気です!")
                                 Motivation(I) = Motivation(I) - 10
                             Case Is < ConScale * 0.5    '半分以上余った
-                                InfoPrint("【コンサート】" & vbCrLf & ConScale & "人の会場に対し、" & ConArari & "枚のチケットしか売れず、あまりぱっとしないコンサートとなってしまいました。")
+                                InfoPrint("【コンサート】" & vbCrLf & ConScale & "人の会場に対し、" & TicketsSold & "枚のチケットしか売れず、あまりぱっとしないコンサートとなってしまいました。")
                                 Motivation(I) = Motivation(I) - 50
                             Case Else
-                                InfoPrint("【コンサート】" & vbCrLf & ConScale & "人の会場に対し、" & ConArari & "枚のチケットが売れました。まずまずの人気です。")
+                                InfoPrint("【コンサート】" & vbCrLf & ConScale & "人の会場に対し、" & TicketsSold & "枚のチケットが売れました。まずまずの人気です。")
                                 Motivation(I) = Motivation(I) - 25
                         End Select
 
@@ -449,7 +449,7 @@ Module BPcode
                         ' cost 2,000,000.
                         VenueCost = ConScale * 2000
                         Dim Uriage As Integer
-                        Uriage = ConArari * ConPrice
+                        Uriage = TicketsSold * ConPrice
 
                         InfoPrint("【コンサート】" & vbCrLf & "売り上げは" & Format(Uriage, "##,###,###") & "円、損益は" & Format(Uriage - VenueCost, "##,###,###") & "円でした。")
                         Sisan = Sisan + (Uriage - VenueCost)
