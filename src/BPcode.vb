@@ -359,7 +359,7 @@ Module BPcode
                         Gyara = Gyara + (Fun2(I) * 200)
                     Case 2  'テレビ出演
                         ' Fee scales with the ratio: 0.5 gives 150,000 yen.
-                        Dim Gain As Integer = ((Daritsu(I) * 300000))
+                        Dim Gain As Integer = Daritsu(I) * 300000
                         ' Log10 of Fun2 is cut to one decimal. Fun2 = 500 gives 2.6, so each step
                         ' adds 2^2.6 ≈ 6.06, stored as 6.
                         Dim Exponent As Double = Int(Math.Log10(Fun2(I)) * 10) / 10
@@ -666,7 +666,7 @@ Module BPcode
     Public Function ToukeiFun(ByVal T As Integer)
         ' Ratio Fun2/Fun1 scaled by 10,000 and truncated. Fun2 = 50 and Fun1 = 100 give 5,000, the
         ' fan count Disp shows.
-        Return (Int(Fun2(T) / Fun1(T) * 10000))
+        Return Int(Fun2(T) / Fun1(T) * 10000)
     End Function
 
     ''' <summary>
@@ -674,7 +674,7 @@ Module BPcode
     ''' chance for those actions.
     ''' </summary>
     Public Function Daritsu(ByVal T As Integer) As Single
-        Return ((Fun2(T) / Fun1(T)))
+        Return Fun2(T) / Fun1(T)
     End Function
 
 End Module
